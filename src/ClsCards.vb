@@ -21,9 +21,8 @@ Public Class ClsCards
     Public Sub New(ByVal n As Integer, ByVal s As Integer)
         m_no = n
         m_suit = s
-        ' Parameter n is reused as the loop counter, so m_no must be set from n before this loop.
-        For n = 0 To m_index.Length - 1
-            m_index(n) = 0
+        For i = 0 To m_index.Length - 1
+            m_index(i) = 0
         Next
         ' Every card starts in NON until State is set.
         m_state = stateCards.NON
